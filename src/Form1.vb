@@ -1,0 +1,55 @@
+Imports System.Speech.Synthesis
+
+Public Class Form1
+
+    Private speaker As New SpeechSynthesizer
+
+    Private Sub btnProcurar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProcurar.Click
+        svfdlg1.FileName = txtExportar.Text
+        If svfdlg1.ShowDialog.Equals(DialogResult.OK) Then
+            txtExportar.Text = svfdlg1.FileName
+        End If
+    End Sub
+
+    Private Sub btnFalar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFalar.Click
+
+        If txtTexto.Text <> String.Empty Then
+            ' The speed bar keeps the TrackBar default range of 0 to 10, so only normal or faster
+            ' rates are reachable.
+            speaker.Rate = Convert.ToInt32(trkbVelocidade.Value)
+            ' The volume bar runs 0 to 100, matching the synthesizer's range.
+            speaker.Volume = Convert.ToInt32(trkbVolume.Value)
+
+            speaker.SpeakAsync(txtTexto.Text)
+        Else
+            MsgBox("Informe um texto para sintetizar.")
+        End If
+    End Sub
+
+    Private Sub btnExportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportar.Click
+        If txtExportar.Text = String.Empty Then
+            MessageBox.Show("Informe um local para salvar o arquivo .WAV", "Arquvo não definido", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+            Try
+                speaker.Rate = Convert.ToInt32(trkbVelocidade.Value)
+                speaker.Volume = Convert.ToInt32(trkbVolume.Value)
+
+                ' Speak blocks until the file is written, then output goes back to the speakers so
+                ' later Falar clicks are heard.
+                Me.speaker.SetOutputToWaveFile(txtExportar.Text)
+                Me.speaker.Speak(txtTexto.Text)
+                Me.speaker.SetOutputToDefaultAudioDevice()
+
+                MessageBox.Show("Arquivo gerado com sucesso.", "Sucesso", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Catch ex As Exception
+                MessageBox.Show("Erro ao gravar o arquivo." + vbNewLine + ex.Message, "Erro", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+        End If
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Rate 0 is normal speaking speed.
+        Me.trkbVelocidade.Value = 0
+        Me.trkbVolume.Value = 70
+    End Sub
+End Class
