@@ -59,6 +59,7 @@ Partial Class Form1
         'trkbVelocidade
         '
         Me.trkbVelocidade.Location = New System.Drawing.Point(13, 308)
+        Me.trkbVelocidade.Minimum = -10
         Me.trkbVelocidade.Name = "trkbVelocidade"
         Me.trkbVelocidade.Size = New System.Drawing.Size(322, 45)
         Me.trkbVelocidade.TabIndex = 2

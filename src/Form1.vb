@@ -14,8 +14,7 @@ Public Class Form1
     Private Sub btnFalar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFalar.Click
 
         If txtTexto.Text <> String.Empty Then
-            ' The speed bar keeps the TrackBar default range of 0 to 10, so only normal or faster
-            ' rates are reachable.
+            ' The speed bar runs -10 (slowest) to 10 (fastest), matching the synthesizer's range.
             speaker.Rate = Convert.ToInt32(trkbVelocidade.Value)
             ' The volume bar runs 0 to 100, matching the synthesizer's range.
             speaker.Volume = Convert.ToInt32(trkbVolume.Value)

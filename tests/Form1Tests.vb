@@ -128,4 +128,9 @@ Public Class Form1Tests
         Dim peak = Function(wave As Byte()) Enumerable.Range(0, (wave.Length - 44) \ 2).Max(Function(i) Math.Abs(CInt(BitConverter.ToInt16(wave, 44 + 2 * i))))
         Assert.True(peak(Exported(10, 0)) < peak(Exported(100, 0)))
     End Sub
+
+    <Fact>
+    Public Sub VelocidadeBarAtItsLeftEndExportsSlowerSpeechThanAtItsRightEnd()
+        Assert.True(Exported(70, -10).Length > Exported(70, 10).Length)
+    End Sub
 End Class
