@@ -46,6 +46,10 @@ Public Class Form1
         End If
     End Sub
 
+    Private Sub btnSair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSair.Click
+        Me.Close()
+    End Sub
+
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Rate 0 is normal speaking speed.
         Me.trkbVelocidade.Value = 0

@@ -94,6 +94,12 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub EncerrarClosesTheForm()
+        form.btnSair.PerformClick()
+        Assert.True(form.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub ProcurarPutsTheAcceptedNameInTheFileBox()
         form.txtExportar.Text = Path.Combine(folder, "a.wav")
         ClickAnswering(form.btnProcurar, Sub(dialog) dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "a.wav").Text = "b.wav")
