@@ -33,11 +33,14 @@ Public Class Form1
                 speaker.Rate = Convert.ToInt32(trkbVelocidade.Value)
                 speaker.Volume = Convert.ToInt32(trkbVolume.Value)
 
-                ' Speak blocks until the file is written, then output goes back to the speakers so
-                ' later Falar clicks are heard.
+                ' Speak blocks until the file is written, then output goes back to the speakers, even
+                ' when writing fails, so the file is closed and later Falar clicks are heard.
                 Me.speaker.SetOutputToWaveFile(txtExportar.Text)
-                Me.speaker.Speak(txtTexto.Text)
-                Me.speaker.SetOutputToDefaultAudioDevice()
+                Try
+                    Me.speaker.Speak(txtTexto.Text)
+                Finally
+                    Me.speaker.SetOutputToDefaultAudioDevice()
+                End Try
 
                 MessageBox.Show("Arquivo gerado com sucesso.", "Sucesso", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
