@@ -15,9 +15,9 @@ Public Class Form1
 
         If txtTexto.Text <> String.Empty Then
             ' The speed bar runs -10 (slowest) to 10 (fastest), matching the synthesizer's range.
-            speaker.Rate = Convert.ToInt32(trkbVelocidade.Value)
+            speaker.Rate = trkbVelocidade.Value
             ' The volume bar runs 0 to 100, matching the synthesizer's range.
-            speaker.Volume = Convert.ToInt32(trkbVolume.Value)
+            speaker.Volume = trkbVolume.Value
 
             speaker.SpeakAsync(txtTexto.Text)
         Else
@@ -30,8 +30,8 @@ Public Class Form1
             MessageBox.Show("Informe um local para salvar o arquivo .WAV", "Arquvo não definido", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             Try
-                speaker.Rate = Convert.ToInt32(trkbVelocidade.Value)
-                speaker.Volume = Convert.ToInt32(trkbVolume.Value)
+                speaker.Rate = trkbVelocidade.Value
+                speaker.Volume = trkbVolume.Value
 
                 ' Speak blocks until the file is written, then output goes back to the speakers, even
                 ' when writing fails, so the file is closed and later Falar clicks are heard.
